@@ -56,6 +56,10 @@ Public Class AddOrganizationTests
         {"rblIncludeMeAsAContact", "No"}, {"rblSendProviderEval", "No"}, {"rblSendProviderCopyOfFormInfo", "No"},
         {"btnSubmit", "Submit"}}
 
+    ' The page's controls as the designer file declares them, in its order: id, then type.
+    Private Shared ReadOnly DesignerControls As MatchCollection = Regex.Matches(
+        File.ReadAllText(Path.Combine(Site.Root, "src", "AddOrganization.aspx.designer.vb")), "Protected WithEvents (\w+) As \S+\.(\w+)")
+
     Shared Sub New()
         ' A browser that ASP.NET serves the client-side validators to.
         http.DefaultRequestHeaders.UserAgent.ParseAdd("Mozilla/5.0 (X11; Linux x86_64) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/120.0 Safari/537.36")
@@ -111,8 +115,7 @@ Public Class AddOrganizationTests
     <Fact>
     Public Sub OpensWithEveryControlAndNoStatusLine()
         Dim page = http.GetStringAsync(Site.Url).Result
-        Dim designer = File.ReadAllText(Path.Combine(Site.Root, "src", "AddOrganization.aspx.designer.vb"))
-        For Each control As Match In Regex.Matches(designer, "Protected WithEvents (\w+) As")
+        For Each control As Match In DesignerControls
             Dim id = control.Groups(1).Value
             If id.StartsWith("lblStatus") Then
                 Assert.DoesNotContain("id=""" & id & """", page)
@@ -129,9 +132,8 @@ Public Class AddOrganizationTests
     <Fact>
     Public Sub EachValidatorChecksTheBoxItFollowsAndFillsTheSummary()
         Dim page = http.GetStringAsync(Site.Url).Result
-        Dim designer = File.ReadAllText(Path.Combine(Site.Root, "src", "AddOrganization.aspx.designer.vb"))
         Dim box As String = Nothing
-        For Each control As Match In Regex.Matches(designer, "Protected WithEvents (\w+) As \S+\.(\w+)")
+        For Each control As Match In DesignerControls
             If control.Groups(2).Value = "TextBox" Then box = control.Groups(1).Value
             If control.Groups(2).Value.EndsWith("Validator") Then
                 Assert.Contains(control.Groups(1).Value & ".controltovalidate = """ & box & """", page)
