@@ -258,7 +258,7 @@ Partial Public Class AddOrganization
                           txtSubmitterFirstName.Text.Trim() & " " & txtSubmitterLastName.Text.Trim()
 
             ' Important: Remove the thank you sentence for the directory admin version.
-            msgBodySB.Replace("Thank you for submitting your organization ", "")
+            msgBodySB.Replace(msgStr, "")
             msg.Body = msgBodySB.ToString()
             msg.IsBodyHtml = True
             msg.DeliveryNotificationOptions = DeliveryNotificationOptions.OnFailure
@@ -363,6 +363,7 @@ Partial Public Class AddOrganization
                 msg.Dispose()
                 msg = Nothing
             End If
+            smtp.Dispose()
         End Try
     End Sub
 
