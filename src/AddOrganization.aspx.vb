@@ -24,7 +24,7 @@ Partial Public Class AddOrganization
         Dim msg As MailMessage = New MailMessage()
         Dim smtp As SmtpClient = New SmtpClient(My.Settings.smtpHost)
         Dim msgBodySB As StringBuilder
-        Dim directoryMsgBodySB As StringBuilder
+        Dim providerMsgBodySB As StringBuilder
         Dim replaceStr = "<br />"
         Dim dt As DateTime
         Dim ft As String
@@ -278,27 +278,27 @@ Partial Public Class AddOrganization
                     .Subject = My.Settings.EmailSubject
                 End With ' End With msg
                 ' The body for the Information Provider (data entry person)
-                directoryMsgBodySB = New StringBuilder(String.Empty)
+                providerMsgBodySB = New StringBuilder(String.Empty)
                 ' Append a message to the information provider at top of
                 ' their copy of the submission.
-                directoryMsgBodySB.Append(replaceStr & replaceStr)
+                providerMsgBodySB.Append(replaceStr & replaceStr)
                 If txtSubmitterLastName.Text.Trim() <> "" Then
-                    directoryMsgBodySB.Append("Dear " & Encoded(txtSubmitterFirstName) _
+                    providerMsgBodySB.Append("Dear " & Encoded(txtSubmitterFirstName) _
                        & " " & Encoded(txtSubmitterLastName) & ",")
                 Else
-                    directoryMsgBodySB.Append("Dear " & Encoded(txtSubmitterFirstName) & ",")
+                    providerMsgBodySB.Append("Dear " & Encoded(txtSubmitterFirstName) & ",")
                 End If
-                directoryMsgBodySB.Append(replaceStr & replaceStr)
-                directoryMsgBodySB.Append("Thank you for submitting your organization for ")
-                directoryMsgBodySB.Append("inclusion in the JobPro Directory. " & _
+                providerMsgBodySB.Append(replaceStr & replaceStr)
+                providerMsgBodySB.Append("Thank you for submitting your organization for ")
+                providerMsgBodySB.Append("inclusion in the JobPro Directory. " & _
                                           "This is a copy of the information you provided:")
-                directoryMsgBodySB.Append(replaceStr & replaceStr)
+                providerMsgBodySB.Append(replaceStr & replaceStr)
                 ' Important: Remove the thank you sentence from the information provider version.
                 msgBodySB.Replace(replaceStr & replaceStr & msgStr _
                                         & replaceStr & replaceStr, "")
-                directoryMsgBodySB.Append(msgBodySB.ToString())
-                directoryMsgBodySB.Append(replaceStr & replaceStr & replaceStr)
-                msg.Body = directoryMsgBodySB.ToString()
+                providerMsgBodySB.Append(msgBodySB.ToString())
+                providerMsgBodySB.Append(replaceStr & replaceStr & replaceStr)
+                msg.Body = providerMsgBodySB.ToString()
                 smtp.Send(msg)
                 ' End of Email to the information provider
             End If
