@@ -26,14 +26,10 @@ Partial Public Class AddOrganization
         Dim msgBodySB As StringBuilder
         Dim providerMsgBodySB As StringBuilder
         Dim replaceStr = "<br />"
-        Dim dt As DateTime
-        Dim ft As String
         Dim datetimeStr As String
         Dim msgStr As String
 
-        dt = Date.Now
-        ft = "ddd. MMMM d, yyyy  h:mm tt"
-        datetimeStr = dt.ToString(ft)
+        datetimeStr = Date.Now.ToString("ddd. MMMM d, yyyy  h:mm tt")
         msgStr = "Thank you for submitting your organization " & datetimeStr & "."
 
         ' Outside try block so it can be referenced in the catch.
@@ -243,7 +239,7 @@ Partial Public Class AddOrganization
             ' needed to use Gmail - requires authenication
             If My.Settings.SupplyCredentials = True Then
                 smtp.UseDefaultCredentials = False
-                smtp.Credentials = CType(New System.Net.NetworkCredential(My.Settings.UserName, My.Settings.Password), System.Net.ICredentialsByHost)
+                smtp.Credentials = New System.Net.NetworkCredential(My.Settings.UserName, My.Settings.Password)
             End If
             smtp.Port = My.Settings.smtpPort
             msg.From = New MailAddress(My.Settings.DirectoryAdministrator)
