@@ -39,7 +39,7 @@ Partial Public Class AddOrganization
             ' We will just add html breaks for the
             ' new line characters because the message being sent is html
             ' If the message were plain text, we'd use vbNewLine.
-            ' Note the html does not need to be surrounded ohtml, head, and body tags.
+            ' Note the html does not need to be surrounded by html, head, and body tags.
             msgBodySB.Append(replaceStr & replaceStr & msgStr _
                                     & replaceStr & replaceStr)
 
